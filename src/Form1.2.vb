@@ -41,7 +41,7 @@ Partial Public Class Form1
     Friend WithEvents connectnetcheck As System.Windows.Forms.CheckBox
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
 
-    Private Sub ljys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ljys.Click
+    Private Sub ljys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondActionButton.Click
         ' Asc reads only the first character, and codes 65 to 90 are the uppercase letters A to Z.
         ' Lowercase or non-letter input is rejected here.
         If HotKeyTextBox.Text = "" Or HotKeyTextBox.Text = " " Then
@@ -517,12 +517,12 @@ errcode:
     End Sub
 
     Private Sub txTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txTimer.Tick
-        ' The timer keeps running after the due time, so tx is shown again on every later tick
+        ' The timer keeps running after the due time, so ReminderForm is shown again on every later tick
         ' until the button cancels it.
         If Now >= ScheduledReminderTime Then
 
-            tx.nr.Text = tsnr.Text
-            tx.Show()
+            ReminderForm.nr.Text = tsnr.Text
+            ReminderForm.Show()
         End If
 
     End Sub

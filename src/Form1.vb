@@ -52,6 +52,20 @@ Partial Public Class Form1
     Friend WithEvents YcmlCheckBox As System.Windows.Forms.CheckBox
 
     ''' <summary>
+    ''' 0 until the first Timer2 tick has registered the stored hotkey, then 1.
+    ''' </summary>
+    Public sfjmqd As Integer
+    ''' <summary>
+    ''' Path of the dongle that SoftKeyYT88.FindPort_2 finds.
+    ''' </summary>
+    Public DevicePath As String
+    ''' <summary>
+    ''' Fills the two 32-byte buffers whose first elements it gets with the first disk's volume name
+    ''' and serial number.
+    ''' </summary>
+    Public Declare Function DiskID32 Lib "DiskID32.dll" (ByRef DiskModel As Byte, ByRef DiskID As Byte) As Integer
+
+    ''' <summary>
     ''' Hashes the text's bytes in the system's default ANSI code page, so non-ASCII input can hash
     ''' differently on machines with other code pages. The result is always 32 lowercase hex
     ''' characters, two per MD5 byte.
@@ -84,7 +98,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Closes the default instance of Form3 along with this window.
     ''' </summary>
-    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Form3.Close()
 
     End Sub
@@ -94,7 +108,7 @@ Partial Public Class Form1
     ''' change it to the registered status, so these edition branches see the status as it was at
     ''' load.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim vol2, diksno2 As String
         Me.DdtxTableAdapter.Fill(Me.PclocksysDataSet.ddtx)
 
@@ -270,7 +284,7 @@ HasError:
     ''' Commits grid edits and writes all changed tables. Any failure, whatever its cause, shows the
     ''' same message about empty names and numeric times.
     ''' </summary>
-    Private Sub BlackProcessBindingNavigatorSaveItem_Click_4(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BlackProcessBindingNavigatorSaveItem_Click_4(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BlackProcessBindingNavigatorSaveItem.Click
 
         On Error GoTo err1
         Me.Validate()
@@ -286,7 +300,7 @@ err1:
     ''' Each tick rereads blackProcess rather than using the bound dataset, so saved edits take
     ''' effect on the next tick.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Timer5.Enabled = True
         Dim ConnStr As String = "provider=microsoft.jet.oledb.4.0;data source=" & Application.StartupPath & "\pclocksys.mdb"
 
@@ -410,7 +424,7 @@ HasError:
     ''' The first tick with sfjmqd at 0 only sets it to 1, registers the hotkey and returns. The
     ''' dongle is polled from the next tick on.
     ''' </summary>
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         If sfjmqd = 0 Then
             sfjmqd = 1
             Call LoadHotkeyAndRegister()
@@ -455,5 +469,46 @@ HasError:
     Private Sub BlackProcessDataGridView_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
 
     End Sub
+
+    ''' <summary>
+    ''' Writes the settings controls back to the sys row 编号 = 1, the inverse of what Form1_Load
+    ''' reads. The registration code (zcode) is tjzcm_Click's.
+    ''' </summary>
+    Private Sub SaveSettings()
+        Dim mycn As New OleDbConnection("provider=microsoft.jet.oledb.4.0;data source=" & Application.StartupPath & "\pclocksys.mdb")
+        mycn.Open()
+        Dim mycmd As New OleDbCommand("update sys set sysrun = ?, connectnet = ?, remotesvr = ?, lmd = ?, lockscm = ?, inputunlock = ?, hotkey = ?, jmqd = ? where 编号 = 1", mycn)
+        mycmd.Parameters.AddWithValue("@sysrun", sysruncheck.Checked)
+        mycmd.Parameters.AddWithValue("@connectnet", connectnetcheck.Checked)
+        mycmd.Parameters.AddWithValue("@remotesvr", remotesvrcheck.Checked)
+        mycmd.Parameters.AddWithValue("@lmd", lmdbar.Value)
+        mycmd.Parameters.AddWithValue("@lockscm", lockscmCheck.Checked)
+        mycmd.Parameters.AddWithValue("@inputunlock", inputunlockCheck.Checked)
+        mycmd.Parameters.AddWithValue("@hotkey", HotKeyTextBox.Text)
+        mycmd.Parameters.AddWithValue("@jmqd", RegistrationCheckBox.Checked)
+        mycmd.ExecuteNonQuery()
+        mycn.Close()
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        SaveSettings()
+    End Sub
+
+    ''' <summary>
+    ''' Makes the program start with the system, from the current user's Run key.
+    ''' </summary>
+    Private Sub InitVar()
+        My.Computer.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run").SetValue("pclock", Application.ExecutablePath)
+    End Sub
+
+    ''' <summary>
+    ''' The target path that a .lnk shortcut holds; any other file's path unchanged.
+    ''' </summary>
+    Private Function GetTargetPath(ByVal FileName As String) As String
+        If LCase(Strings.Right(FileName, 4)) <> ".lnk" Then
+            Return FileName
+        End If
+        Return CreateObject("WScript.Shell").CreateShortcut(FileName).TargetPath
+    End Function
 
 End Class
