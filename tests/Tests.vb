@@ -32,4 +32,39 @@ Public Module Tests
         Check(Messages.Contains("注册失败，注册码错误。") And main.StatusLabel.Text = "A计划(未注册)", "wrong code rejected")
         Check(Sql("select zcode from sys") = "", "no code stored")
     End Sub
+
+    Public Sub HotkeyHidesAndBringsBackTheWindow()
+        Dim main = StartProgram()
+        main.HotKeyTextBox.Text = ""
+        Check(Messages.Contains("热键必须是A-Z之间的字母。") And main.HotKeyTextBox.Text = "M", "empty letter reset to M")
+        Click(main.SecondActionButton)
+        Check(Messages.Contains("按 ALT + CTRL + M 键唤出主界面") And Not main.Visible And main.Timer1.Enabled And Not main.Timer2.Enabled, "hidden behind the hotkey")
+        Pump(300)
+        Diagnostics.Process.Start("xdotool", "key ctrl+alt+m").WaitForExit()
+        Check(Pump(3000, Function() main.Visible) And Not main.Timer1.Enabled And Not main.Timer5.Enabled, "the hotkey shows the window")
+    End Sub
+
+    Public Sub StoredHotkeyIsRegisteredAtStart()
+        Sql("update sys set hotkey = 'K', jmqd = 1 where 编号 = 1")
+        Dim main = StartProgram()
+        Check(main.RegistrationCheckBox.Checked And main.Timer1.Enabled And Not main.Timer2.Enabled, "silent start registers the hotkey")
+        main.Hide()
+        Diagnostics.Process.Start("xdotool", "key ctrl+alt+k").WaitForExit()
+        Check(Pump(3000, Function() main.Visible), "Ctrl+Alt+K shows the window")
+    End Sub
+
+    Public Sub FirstTimer2TickRegistersTheStoredHotkey()
+        Sql("update sys set hotkey = 'J' where 编号 = 1")
+        Dim main = StartProgram()
+        Check(Pump(3000, Function() Not main.Timer2.Enabled) And main.Timer1.Enabled, "first tick switches the timers")
+        main.Hide()
+        Diagnostics.Process.Start("xdotool", "key ctrl+alt+j").WaitForExit()
+        Check(Pump(3000, Function() main.Visible), "Ctrl+Alt+J shows the window")
+    End Sub
+
+    Public Sub UnregisteredNoticeShowsEachInterval()
+        Dim main = StartProgram()
+        main.Timer6.Interval = 100
+        Check(Pump(2000, Function() Global.pclock.My.MyProject.Forms.ad.Visible) And Global.pclock.My.MyProject.Forms.ad.Label1.Text = main.Label19.Text And main.Label19.Text <> "", "ad shows Label19's notice")
+    End Sub
 End Module
