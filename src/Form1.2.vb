@@ -293,7 +293,7 @@ errcode:
 
                 zhouliang = 1
                 ' Scans the path from the end, first cutting the extension at the last dot and
-                ' then keeping the text after the last backslash. For "C:\Apps\game.exe",
+                ' then keeping the text after the last backslash (or slash, on this platform). For "C:\Apps\game.exe",
                 ' zhouliang 4 finds ".exe" and leaves "C:\Apps\game", then zhouliang 5 finds
                 ' "\game" and leaves "game". The shortened string then ends the loop.
                 Do
@@ -301,7 +301,7 @@ errcode:
                         files(0) = Strings.Left(files(0), Len(files(0)) - zhouliang)
                     End If
 
-                    If Strings.Left(Strings.Right(files(0), zhouliang), 1) = "\" Then
+                    If Strings.Left(Strings.Right(files(0), zhouliang), 1) Like "[\/]" Then
                         files(0) = Strings.Right(files(0), zhouliang - 1)
 
                         If zhouxun = 1 Then

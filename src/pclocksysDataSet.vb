@@ -10,12 +10,13 @@ Partial Public Class pclocksysDataSet
 
     ''' <summary>
     ''' Adds a table of the given name and (column name, type) pairs. The first column is the
-    ''' autonumber key: new rows get negative ids until the database gives them theirs.
+    ''' autonumber key: new rows get negative ids until the database gives them theirs. Yes/No
+    ''' columns start as No, as Jet's do.
     ''' </summary>
     Private Function NewTable(ByVal name As String, ByVal ParamArray columns() As Object) As DataTable
         Dim table As DataTable = Tables.Add(name)
         For i As Integer = 0 To columns.Length - 1 Step 2
-            table.Columns.Add(columns(i), columns(i + 1))
+            table.Columns.Add(columns(i), columns(i + 1)).DefaultValue = If(columns(i + 1) Is GetType(Boolean), False, DBNull.Value)
         Next
         table.Columns(0).AutoIncrement = True
         table.Columns(0).AutoIncrementSeed = -1
@@ -49,7 +50,14 @@ Namespace pclocksysDataSetTableAdapters
             Return Adapter().Fill(table)
         End Function
 
+        ''' <summary>
+        ''' Writes the table's changes. A row added with nothing but defaults in it is dropped first: Mono's
+        ''' DataGridView adds its new-row placeholder to the table when a Fill moves the position.
+        ''' </summary>
         Public Function Update(ByVal table As DataTable) As Integer
+            For Each row As DataRow In table.Select("", "", DataViewRowState.Added)
+                If table.Columns.Cast(Of DataColumn).Skip(1).All(Function(column) row(column).Equals(column.DefaultValue)) Then row.Delete()
+            Next
             Return Adapter().Update(table)
         End Function
     End Class

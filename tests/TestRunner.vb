@@ -80,6 +80,23 @@ Module TestRunner
         button.PerformClick()
     End Sub
 
+    ''' <summary>A copy of sleep named name, in a folder of the tests; its path.</summary>
+    Function OwnProgram(ByVal name As String) As String
+        Dim file As String = IO.Path.Combine(Folder, "programs", name)
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+        IO.File.Copy("/bin/sleep", file, True)
+        Return file
+    End Function
+
+    ''' <summary>Starts a copy of sleep under a name of its own, for a minute.</summary>
+    Function StartOwnProcess(ByVal name As String) As Diagnostics.Process
+        Return Diagnostics.Process.Start(OwnProgram(name), "60")
+    End Function
+
+    Function Running(ByVal name As String) As Boolean
+        Return Diagnostics.Process.GetProcessesByName(name).Length > 0
+    End Function
+
     Sub Check(ByVal condition As Boolean, ByVal what As String)
         If Not condition Then Throw New Exception(what & " (messages: " & String.Join(" | ", Messages) & ")")
     End Sub

@@ -67,4 +67,77 @@ Public Module Tests
         main.Timer6.Interval = 100
         Check(Pump(2000, Function() Global.pclock.My.MyProject.Forms.ad.Visible) And Global.pclock.My.MyProject.Forms.ad.Label1.Text = main.Label19.Text And main.Label19.Text <> "", "ad shows Label19's notice")
     End Sub
+
+    Public Sub BlacklistGridEditsAreSaved()
+        Sql("insert into blackProcess (name, Processname, closeit, ttimer) values ('a', 'pclka', 0, 5), ('b', 'pclkb', 0, 5)")
+        Dim main = StartProgram()
+        Dim table = main.PclocksysDataSet.blackProcess
+        table.Rows(0)("ttimer") = 7
+        table.Rows(1).Delete()
+        table.Rows.Add(Nothing, "c", "pclkc", True, 3)
+        Click(main.BlackProcessBindingNavigatorSaveItem)
+        Check(Sql("select group_concat(Processname || ttimer || closeit) from blackProcess") = "pclka70,pclkc31", "edits, deletes and inserts saved")
+        table.Rows.Add(Nothing, "d", DBNull.Value, False, 0)
+        Click(main.BlackProcessBindingNavigatorSaveItem)
+        Check(Messages.Contains("保存信息失败！进程名称不可为空。限制运行时间必须为数字。"), "a row without a process name refused")
+    End Sub
+
+    Public Sub BlacklistedProcessAndTaskManagerAreClosed()
+        Dim victim = StartOwnProcess("pclkvictim")
+        Dim taskmgr = StartOwnProcess("taskmgr")
+        Dim allowed = StartOwnProcess("pclkallowed")
+        Sql("insert into blackProcess (name, Processname, closeit, ttimer) values ('v', 'pclkvict', 1, 0), ('a', 'pclkallowed', 1, 5)")
+        Sql("update sys set connectnet = 1 where 编号 = 1")
+        StartProgram()
+        Check(Pump(6000, Function() victim.HasExited And taskmgr.HasExited), "blacklisted process and taskmgr closed")
+        Check(Messages.Contains("对不起，本系统禁止运行该软件。您的软件尚未注册，注册后将不出现此提示信息") And Not allowed.HasExited, "only the used-up row's process closed, with its message")
+        allowed.Kill()
+    End Sub
+
+    Public Sub AllowanceCountsDownThenCloses()
+        Dim victim = StartOwnProcess("pclkcounted")
+        Sql("insert into blackProcess (name, Processname, closeit, ttimer) values ('c', 'pclkcounted', 1, 1)")
+        Dim main = StartProgram()
+        main.Timer5.Interval = 500
+        Check(Pump(8000, Function() victim.HasExited), "closed once the allowance is used")
+        Check(Sql("select ttimer from blackProcess") = 0, "allowance counted down")
+    End Sub
+
+    Public Sub MustRunGridEditsAreSaved()
+        Sql("insert into mustrunlist (name, Processname, file, runbykey, runbynokey) values ('a', 'pclka', '/a', 0, 0), ('b', 'pclkb', '/b', 0, 0)")
+        Dim main = StartProgram()
+        Dim table = main.PclocksysDataSet.mustrunlist
+        table.Rows(0)("file") = "/c"
+        table.Rows(1).Delete()
+        table.Rows.Add(Nothing, "d", "pclkd", "/d", False, False)
+        Click(main.ToolStripButton7)
+        Check(Sql("select group_concat(Processname || file) from mustrunlist") = "pclka/c,pclkd/d", "edits, deletes and inserts saved")
+    End Sub
+
+    Public Sub MustRunProgramIsRelaunched()
+        Sql("insert into mustrunlist (name, Processname, file, runbykey, runbynokey) values ('s', 'pclkshown', '" & OwnProgram("pclkshown") & " 60', 1, 0), ('h', 'pclkhidden', '" & OwnProgram("pclkhidden") & " 60', 0, 1)")
+        StartProgram()
+        Check(Pump(5000, Function() Running("pclkshown")), "runbykey program started while shown")
+        Check(Not Running("pclkhidden"), "runbynokey program not started while shown")
+        Pump(1500)
+        Check(Diagnostics.Process.GetProcessesByName("pclkshown").Length = 1, "started once")
+        Diagnostics.Process.GetProcessesByName("pclkshown")(0).Kill()
+    End Sub
+
+    Public Sub DroppedProgramAndShortcutAreAdded()
+        Dim main = StartProgram()
+        Dim target = Text.Encoding.Default.GetBytes(OwnProgram("pclktarget.exe"))
+        Dim lnk(76 + 28 + target.Length + 1) As Byte
+        lnk(0) = &H4C : lnk(20) = 2 : lnk(76 + 16) = 28 : lnk(76 + 24) = 28 + target.Length + 1
+        target.CopyTo(lnk, 76 + 28)
+        Dim shortcut = IO.Path.Combine(Folder, "programs", "game.lnk")
+        IO.File.WriteAllBytes(shortcut, lnk)
+        Dim drop = Sub(files As String()) main.MustrunlistDataGridView.GetType().GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.MustrunlistDataGridView, {New DragEventArgs(New DataObject(DataFormats.FileDrop, files), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move)})
+        drop({OwnProgram("pclkdropped.exe"), shortcut})
+        Check(Sql("select count(*) from mustrunlist") = 0, "a drop of two files ignored")
+        drop({OwnProgram("pclkdropped.exe")})
+        drop({shortcut})
+        Check(Sql("select group_concat(name || ',' || Processname) from mustrunlist") = "pclkdropped,pclkdropped,game,pclktarget", "names and process names inserted")
+        Check(main.PclocksysDataSet.mustrunlist.Rows.Count = 2 And Messages.Where(Function(m) m.StartsWith("软件名为 ")).Count() = 2, "shown, with the success message")
+    End Sub
 End Module
