@@ -556,13 +556,17 @@ errcode:
         tsxx = "  "
         Dim zxml As String = "99999"
         On Error GoTo errcode
-        ' ddtx.Show() is called once for each due row. The loop ends when reading past the last
-        ' row jumps to errcode, and when no rows are due nothing is shown.
+        ' ddtx is shown with each due row's message and time, and the row's command is run when
+        ' its ycml is ticked. The loop ends when reading past the last row jumps to errcode, and
+        ' when no rows are due nothing is shown.
         Do
             zxml = ds.Tables("zxml").Rows(i).Item(3)
             tsxx = ds.Tables("tsxx").Rows(i).Item(2)
             rqsj = ds.Tables("rqsj").Rows(i).Item(1)
+            ddtx.sj.Text = rqsj
+            ddtx.nr.Text = tsxx
             ddtx.Show()
+            If ds.Tables("zxml").Rows(i).Item(4) = True Then Shell(zxml)
             i = i + 1
         Loop
 

@@ -530,7 +530,7 @@ Partial Class Form1
         '
         'YcmlCheckBox
         '
-        Me.YcmlCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.DdtxBindingSource, "ycml", True))
+        Me.YcmlCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.DdtxBindingSource, "ycml", True))
         Me.YcmlCheckBox.Location = New System.Drawing.Point(398, 79)
         Me.YcmlCheckBox.Name = "YcmlCheckBox"
         Me.YcmlCheckBox.Size = New System.Drawing.Size(78, 21)

@@ -35,7 +35,7 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>Jet SQL as SQLite runs it: "now" is the current local date and time.</summary>
         Friend Shared Function JetCommand(ByVal sql As String, ByVal connection As OleDbConnection) As SqliteCommand
-            sql = Text.RegularExpressions.Regex.Replace(sql, "\bnow\b(?!\s*\()", "'" & Now.ToString("yyyy-MM-dd HH:mm:ss") & "'", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            sql = Text.RegularExpressions.Regex.Replace(sql, "\bnow\b(?!\s*\()", "'" & Now.ToString("yyyy-MM-dd HH:mm:ss.FFFFFFF") & "'", Text.RegularExpressions.RegexOptions.IgnoreCase)
             Return New SqliteCommand(sql, connection.Connection)
         End Function
     End Class

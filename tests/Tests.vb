@@ -140,4 +140,35 @@ Public Module Tests
         Check(Sql("select group_concat(name || ',' || Processname) from mustrunlist") = "pclkdropped,pclkdropped,game,pclktarget", "names and process names inserted")
         Check(main.PclocksysDataSet.mustrunlist.Rows.Count = 2 And Messages.Where(Function(m) m.StartsWith("软件名为 ")).Count() = 2, "shown, with the success message")
     End Sub
+
+    Public Sub IntervalReminderPopsUpSnoozesAndStops()
+        Dim main = StartProgram(), popup = Global.pclock.My.MyProject.Forms.ReminderForm
+        main.sjjg.Text = ""
+        main.tsnr.Text = "该喝水了"
+        main.txTimer.Interval = 100
+        Click(main.ts)
+        Check(Pump(3000, Function() popup.Visible) And popup.nr.Text = "该喝水了" And main.ts.Text = "取消定时提醒", "blank interval pops up at once")
+        main.sjjg.Text = "1"
+        Click(popup.Button2)
+        Check(Not popup.Visible And main.txTimer.Enabled And main.ScheduledReminderTime > Now.AddSeconds(50), "snoozed a minute")
+        main.ScheduledReminderTime = Now
+        Check(Pump(3000, Function() popup.Visible), "pops up again when due")
+        Click(popup.Button1)
+        Check(Not popup.Visible And Not main.txTimer.Enabled And main.ts.Text = "开始定时提醒", "stopped")
+    End Sub
+
+    Public Sub ScheduledRowSavedThenPopsUpAndRunsCommand()
+        Dim main = StartProgram(), popup = Global.pclock.My.MyProject.Forms.ddtx, rows = main.PclocksysDataSet.ddtx.Rows
+        For Each f In {"a", "b", "c"}
+            IO.File.Delete("/tmp/pclock6" & f)
+        Next
+        rows.Add(Nothing, Now.AddMinutes(-1), "提醒a", "touch /tmp/pclock6a", True)
+        rows.Add(Nothing, Now.AddMinutes(-1), "提醒b", "touch /tmp/pclock6b", False)
+        rows.Add(Nothing, Now.AddHours(1), "提醒c", "touch /tmp/pclock6c", True)
+        Click(main.ToolStripButton14)
+        main.ddtxTimer.Interval = 100
+        Check(Pump(3000, Function() popup.Visible And IO.File.Exists("/tmp/pclock6a")) And popup.nr.Text = "提醒b" And CDate(popup.sj.Text) < Now, "due rows pop up, the later one not")
+        Pump(300)
+        Check(Not IO.File.Exists("/tmp/pclock6b") And Not IO.File.Exists("/tmp/pclock6c"), "only the ticked due command runs")
+    End Sub
 End Module
