@@ -90,4 +90,96 @@ Partial Public Class Form1
         ActionEncrypt = 1
         ActionDecrypt = 2
     End Enum
+
+    ' Picks the file to encrypt. Its encrypted copy is proposed beside it, named with .encrypt added.
+    Private Sub btnBrowseEncrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseEncrypt.Click
+        If OpenFileDialog.ShowDialog() = DialogResult.OK Then
+            txtFileToEncrypt.Text = OpenFileDialog.FileName
+            txtDestinationEncrypt.Text = OpenFileDialog.FileName & ".encrypt"
+            btnChangeEncrypt.Enabled = True
+            btnEncrypt.Enabled = True
+        End If
+    End Sub
+
+    ' Picks the file to decrypt. Its decrypted copy drops the .encrypt extension, or adds .decrypt
+    ' where the file has no such extension.
+    Private Sub btnBrowseDecrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseDecrypt.Click
+        If OpenFileDialog.ShowDialog() = DialogResult.OK Then
+            txtFileToDecrypt.Text = OpenFileDialog.FileName
+            If LCase(IO.Path.GetExtension(OpenFileDialog.FileName)) = ".encrypt" Then
+                txtDestinationDecrypt.Text = IO.Path.ChangeExtension(OpenFileDialog.FileName, Nothing)
+            Else
+                txtDestinationDecrypt.Text = OpenFileDialog.FileName & ".decrypt"
+            End If
+            btnChangeDecrypt.Enabled = True
+            btnDecrypt.Enabled = True
+        End If
+    End Sub
+
+    ' Keeps the destination's file name and picks another folder for it.
+    Private Sub btnChangeEncrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeEncrypt.Click
+        If FolderBrowserDialog.ShowDialog() = DialogResult.OK Then
+            txtDestinationEncrypt.Text = IO.Path.Combine(FolderBrowserDialog.SelectedPath, IO.Path.GetFileName(txtDestinationEncrypt.Text))
+        End If
+    End Sub
+
+    Private Sub btnChangeDecrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeDecrypt.Click
+        If FolderBrowserDialog.ShowDialog() = DialogResult.OK Then
+            txtDestinationDecrypt.Text = IO.Path.Combine(FolderBrowserDialog.SelectedPath, IO.Path.GetFileName(txtDestinationDecrypt.Text))
+        End If
+    End Sub
+
+    Private Sub btnEncrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEncrypt.Click
+        EncryptOrDecryptFile(txtFileToEncrypt.Text, txtDestinationEncrypt.Text, txtPassEncrypt.Text, txtConPassEncrypt.Text, CryptoAction.ActionEncrypt)
+    End Sub
+
+    Private Sub btnDecrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDecrypt.Click
+        EncryptOrDecryptFile(txtFileToDecrypt.Text, txtDestinationDecrypt.Text, txtPassDecrypt.Text, txtConPassDecrypt.Text, CryptoAction.ActionDecrypt)
+    End Sub
+
+    ' Checks the password against its confirmation, derives an AES key and IV from it, and encrypts
+    ' or decrypts the whole file in blocks, showing the progress in pbStatus.
+    Private Sub EncryptOrDecryptFile(ByVal source As String, ByVal destination As String, ByVal pass As String, ByVal conPass As String, ByVal action As CryptoAction)
+        If pass = "" Or conPass = "" Then
+            MsgBox("请输入密码并再次确认密码。", , "MP2PC电脑卫士")
+            Exit Sub
+        End If
+        If pass <> conPass Then
+            MsgBox("两次输入的密码不一致！", , "MP2PC电脑卫士")
+            Exit Sub
+        End If
+        Dim derive As New Rfc2898DeriveBytes(pass, System.Text.Encoding.UTF8.GetBytes("pclocksys"), 1000)
+        Dim aes As New RijndaelManaged()
+        aes.Key = derive.GetBytes(32)
+        aes.IV = derive.GetBytes(16)
+        Dim transform As ICryptoTransform = If(action = CryptoAction.ActionEncrypt, aes.CreateEncryptor(), aes.CreateDecryptor())
+        Dim buffer(65535) As Byte
+        Dim count As Integer, done As Long
+        Dim temp As String = destination & ".tmp"
+        pbStatus.Value = 0
+        Try
+            Using input As New IO.FileStream(source, IO.FileMode.Open, IO.FileAccess.Read), output As New IO.FileStream(temp, IO.FileMode.Create), crypto As New CryptoStream(output, transform, CryptoStreamMode.Write)
+                Do
+                    count = input.Read(buffer, 0, buffer.Length)
+                    crypto.Write(buffer, 0, count)
+                    done += count
+                    pbStatus.Value = If(input.Length = 0, 100, done * 100 \ input.Length)
+                Loop While count > 0
+            End Using
+            ' The output goes to a temporary file first, so a wrong password leaves a file of the
+            ' destination's name as it was.
+            IO.File.Delete(destination)
+            IO.File.Move(temp, destination)
+        Catch ex As CryptographicException
+            ' With a wrong password the padding of the last block does not decrypt.
+            MsgBox("密码错误，无法解密文件。", , "MP2PC电脑卫士")
+            Exit Sub
+        Catch ex As Exception
+            MsgBox("操作失败：" & ex.Message, , "MP2PC电脑卫士")
+            Exit Sub
+        Finally
+            If IO.File.Exists(temp) Then IO.File.Delete(temp)
+        End Try
+        MsgBox(If(action = CryptoAction.ActionEncrypt, "文件加密成功！", "文件解密成功！"), , "MP2PC电脑卫士")
+    End Sub
 End Class

@@ -171,4 +171,35 @@ Public Module Tests
         Pump(300)
         Check(Not IO.File.Exists("/tmp/pclock6b") And Not IO.File.Exists("/tmp/pclock6c"), "only the ticked due command runs")
     End Sub
+
+    Public Sub EncryptThenDecryptGivesSameBytes()
+        Dim main = StartProgram(), f = IO.Path.Combine(IO.Path.GetTempPath(), "pclock7.bin"), data(200000) As Byte
+        Call New Random(7).NextBytes(data)
+        IO.File.WriteAllBytes(f, data)
+        main.txtFileToEncrypt.Text = f : main.txtDestinationEncrypt.Text = f & ".encrypt"
+        main.txtPassEncrypt.Text = "密码7" : main.txtConPassEncrypt.Text = "密码7" : main.btnEncrypt.Enabled = True
+        Click(main.btnEncrypt)
+        Check(Not IO.File.ReadAllBytes(f & ".encrypt").SequenceEqual(data), "output differs")
+        main.txtFileToDecrypt.Text = f & ".encrypt" : main.txtDestinationDecrypt.Text = f & ".out"
+        main.txtPassDecrypt.Text = "密码7" : main.txtConPassDecrypt.Text = "密码7" : main.btnDecrypt.Enabled = True
+        Click(main.btnDecrypt)
+        Check(IO.File.ReadAllBytes(f & ".out").SequenceEqual(data) And main.pbStatus.Value = 100, "same bytes back")
+        Check(Messages.SequenceEqual({"文件加密成功！", "文件解密成功！"}), "done messages")
+    End Sub
+
+    Public Sub MismatchedConfirmationAndWrongPassword()
+        Dim main = StartProgram(), f = IO.Path.Combine(IO.Path.GetTempPath(), "pclock7.txt")
+        IO.File.WriteAllText(f, "pclock")
+        IO.File.Delete(f & ".encrypt")
+        main.txtFileToEncrypt.Text = f : main.txtDestinationEncrypt.Text = f & ".encrypt"
+        main.txtPassEncrypt.Text = "a" : main.txtConPassEncrypt.Text = "b" : main.btnEncrypt.Enabled = True
+        Click(main.btnEncrypt)
+        Check(Messages.Contains("两次输入的密码不一致！") And Not IO.File.Exists(f & ".encrypt"), "mismatch refused")
+        main.txtConPassEncrypt.Text = "a"
+        Click(main.btnEncrypt)
+        main.txtFileToDecrypt.Text = f & ".encrypt" : main.txtDestinationDecrypt.Text = f
+        main.txtPassDecrypt.Text = "c" : main.txtConPassDecrypt.Text = "c" : main.btnDecrypt.Enabled = True
+        Click(main.btnDecrypt)
+        Check(Messages.Contains("密码错误，无法解密文件。") And IO.File.ReadAllText(f) = "pclock", "wrong password refused, file kept")
+    End Sub
 End Module
