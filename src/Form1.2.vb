@@ -293,7 +293,7 @@ errcode:
 
                 zhouliang = 1
                 ' Scans the path from the end, first cutting the extension at the last dot and
-                ' then keeping the text after the last backslash (or slash, on this platform). For "C:\Apps\game.exe",
+                ' then keeping the text after the last backslash or slash. For "C:\Apps\game.exe",
                 ' zhouliang 4 finds ".exe" and leaves "C:\Apps\game", then zhouliang 5 finds
                 ' "\game" and leaves "game". The shortened string then ends the loop.
                 Do

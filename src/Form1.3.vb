@@ -174,9 +174,6 @@ Partial Public Class Form1
             ' With a wrong password the padding of the last block does not decrypt.
             MsgBox("密码错误，无法解密文件。", , "MP2PC电脑卫士")
             Exit Sub
-        Catch ex As Exception
-            MsgBox("操作失败：" & ex.Message, , "MP2PC电脑卫士")
-            Exit Sub
         Finally
             If IO.File.Exists(temp) Then IO.File.Delete(temp)
         End Try

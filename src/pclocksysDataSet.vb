@@ -51,8 +51,8 @@ Namespace pclocksysDataSetTableAdapters
         End Function
 
         ''' <summary>
-        ''' Writes the table's changes. A row added with nothing but defaults in it is dropped first: Mono's
-        ''' DataGridView adds its new-row placeholder to the table when a Fill moves the position.
+        ''' Writes the table's changes. A row added with nothing but defaults in it is dropped
+        ''' first: Mono's DataGridView adds its new-row placeholder when a Fill moves the position.
         ''' </summary>
         Public Function Update(ByVal table As DataTable) As Integer
             For Each row As DataRow In table.Select("", "", DataViewRowState.Added)
