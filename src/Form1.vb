@@ -408,14 +408,19 @@ HasError:
 
         Dim currentProcess As Process
         For Each currentProcess In Process.GetProcesses
-            Console.WriteLine(currentProcess.ProcessName)
+            ' A process that has ended since the list was taken has no name left to read: it is
+            ' passed over.
+            Try
+                Console.WriteLine(currentProcess.ProcessName)
 
-            If connectnetcheck.Checked = True And currentProcess.ProcessName = "taskmgr" Then
-                currentProcess.Kill()
-            End If
-            If connectnetcheck.Checked = True And currentProcess.ProcessName = "TASKMGR" Then
-                currentProcess.Kill()
-            End If
+                If connectnetcheck.Checked = True And currentProcess.ProcessName = "taskmgr" Then
+                    currentProcess.Kill()
+                End If
+                If connectnetcheck.Checked = True And currentProcess.ProcessName = "TASKMGR" Then
+                    currentProcess.Kill()
+                End If
+            Catch ex As InvalidOperationException
+            End Try
 
         Next
     End Sub

@@ -86,11 +86,14 @@ Public Module Tests
         Dim victim = StartOwnProcess("pclkvictim")
         Dim taskmgr = StartOwnProcess("taskmgr")
         Dim allowed = StartOwnProcess("pclkallowed")
+        Diagnostics.Process.Start("sh", "-c 'while kill -0 " & allowed.Id & " 2>/dev/null; do " & OwnProgram("pclkbrief") & " 0; done'")
         Sql("insert into blackProcess (name, Processname, closeit, ttimer) values ('v', 'pclkvict', 1, 0), ('a', 'pclkallowed', 1, 5)")
         Sql("update sys set connectnet = 1 where 编号 = 1")
         StartProgram()
         Check(Pump(6000, Function() victim.HasExited And taskmgr.HasExited), "blacklisted process and taskmgr closed")
         Check(Messages.Contains("对不起，本系统禁止运行该软件。您的软件尚未注册，注册后将不出现此提示信息") And Not allowed.HasExited, "only the used-up row's process closed, with its message")
+        taskmgr = StartOwnProcess("taskmgr")
+        Check(Pump(6000, Function() taskmgr.HasExited), "taskmgr closed while short-lived processes come and go")
         allowed.Kill()
     End Sub
 
