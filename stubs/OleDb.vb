@@ -68,7 +68,7 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbDataAdapter
-        Private ReadOnly Adapter As SqliteDataAdapter
+        Private WithEvents Adapter As SqliteDataAdapter
 
         Public Sub New(ByVal sql As String, ByVal connection As OleDbConnection)
             Adapter = New SqliteDataAdapter(OleDbConnection.JetCommand(sql, connection))
@@ -82,10 +82,17 @@ Namespace Global.System.Data.OleDb
             Return Adapter.Fill(table)
         End Function
 
-        ''' <summary>Writes the table's inserts, edits and deletes, keyed on its primary key.</summary>
+        ''' <summary>
+        ''' Writes the table's inserts, edits and deletes, keyed on its primary key. An inserted row takes
+        ''' the autonumber that the database gave it, so that later edits and deletes of it find it.
+        ''' </summary>
         Public Function Update(ByVal table As DataTable) As Integer
             Dim builder As New SqliteCommandBuilder(Adapter)
             Return Adapter.Update(table)
         End Function
+
+        Private Sub TakeNewId(ByVal sender As Object, ByVal e As Common.RowUpdatedEventArgs) Handles Adapter.RowUpdated
+            If e.StatementType = StatementType.Insert Then e.Row(e.Row.Table.PrimaryKey(0)) = New SqliteCommand("select last_insert_rowid()", e.Command.Connection).ExecuteScalar()
+        End Sub
     End Class
 End Namespace

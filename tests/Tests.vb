@@ -117,6 +117,18 @@ Public Module Tests
         Check(Sql("select group_concat(Processname || file) from mustrunlist") = "pclka/c,pclkd/d", "edits, deletes and inserts saved")
     End Sub
 
+    Public Sub RowAddedInThisRunIsChangedThenDeleted()
+        Dim main = StartProgram(), table = main.PclocksysDataSet.mustrunlist
+        table.Rows.Add(Nothing, "keep", "pclkkeep", "/keep", False, False)
+        Click(main.ToolStripButton7)
+        table.Rows(0)("runbykey") = True
+        Click(main.ToolStripButton7)
+        Check(Sql("select group_concat(id || Processname || runbykey) from mustrunlist") = "1pclkkeep1", "the saved row changed")
+        table.Rows(0).Delete()
+        Click(main.ToolStripButton7)
+        Check(Sql("select count(*) from mustrunlist") = 0, "the saved row deleted")
+    End Sub
+
     Public Sub MustRunProgramIsRelaunched()
         Sql("insert into mustrunlist (name, Processname, file, runbykey, runbynokey) values ('s', 'pclkshown', '" & OwnProgram("pclkshown") & " 60', 1, 0), ('h', 'pclkhidden', '" & OwnProgram("pclkhidden") & " 60', 0, 1)")
         StartProgram()
