@@ -516,4 +516,20 @@ HasError:
         Return CreateObject("WScript.Shell").CreateShortcut(FileName).TargetPath
     End Function
 
+    ''' <summary>
+    ''' Commits the focused control's pending value, as Windows Forms' Validate does and Mono's does
+    ''' not: its bound value is written to the data source, and a grid ends the edit of its cell.
+    ''' </summary>
+    Public Shadows Function Validate() As Boolean
+        Dim focused As Control = ActiveControl
+        Do While focused IsNot Nothing
+            For Each binding As Binding In focused.DataBindings
+                binding.WriteValue()
+            Next
+            If TypeOf focused Is DataGridView Then CType(focused, DataGridView).EndEdit()
+            focused = focused.Parent
+        Loop
+        Return True
+    End Function
+
 End Class

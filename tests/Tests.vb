@@ -129,6 +129,24 @@ Public Module Tests
         Check(Sql("select count(*) from mustrunlist") = 0, "the saved row deleted")
     End Sub
 
+    Public Sub ValueStillBeingEditedIsSaved()
+        Sql("insert into ddtx (rqsj, tsxx, zxml, ycml) values ('2027-01-01 10:00:00', 'old', '', 0)")
+        Sql("insert into mustrunlist (name, Processname, file, runbykey, runbynokey) values ('a', 'pclka', '/a', 0, 0)")
+        Dim main = StartProgram(), grid = main.MustrunlistDataGridView
+        main.TabControl0.SelectedTab = main.TabPage8
+        main.ActiveControl = main.TsxxTextBox
+        main.TsxxTextBox.Text = "meeting moved"
+        Click(main.ToolStripButton14)
+        Check(Sql("select tsxx from ddtx") = "meeting moved", "the text box's value saved")
+        main.TabControl0.SelectedTab = main.TabPage7
+        main.ActiveControl = grid
+        grid.CurrentCell = grid.Rows(0).Cells(2)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = "pclknew"
+        Click(main.ToolStripButton7)
+        Check(Sql("select Processname from mustrunlist") = "pclknew", "the grid cell's value saved")
+    End Sub
+
     Public Sub MustRunProgramIsRelaunched()
         Sql("insert into mustrunlist (name, Processname, file, runbykey, runbynokey) values ('s', 'pclkshown', '" & OwnProgram("pclkshown") & " 60', 1, 0), ('h', 'pclkhidden', '" & OwnProgram("pclkhidden") & " 60', 0, 1)")
         StartProgram()
