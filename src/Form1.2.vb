@@ -155,8 +155,10 @@ Partial Public Class Form1
         Dim runbykey As String = "  "
         Dim runbynonkey As String = "  "
         ' Reading Rows(i) beyond the last row raises an error that jumps to errcode. That is how
-        ' the endless Do loop ends, and an empty table ends it on the first pass.
+        ' the endless Do loop ends, and an empty table ends it on the first pass. An error on an
+        ' earlier row, such as an empty column or a file that cannot be run, passes over that row.
         On Error GoTo errcode
+nextrow:
         Do
             runbynonkey = ds.Tables("runbynokey").Rows(i).Item(5)
             runbykey = ds.Tables("runbykey").Rows(i).Item(4)
@@ -210,6 +212,7 @@ Partial Public Class Form1
 
 
 errcode:
+        If i < ds.Tables("file").Rows.Count Then i = i + 1 : Resume nextrow
         cnn.Close()
         ' Task Manager is closed after each pass only when connectnetcheck is ticked.
         If connectnetcheck.Checked = True Then
@@ -324,6 +327,11 @@ errcode:
             End If
 
 
+            If TextBox1.Text = "" Or TextBox2.Text = "" Then
+                MsgBox("无法加入禁止运行名单，因为没找到软件名或进程名。", vbOKOnly + 0, "操作失败")
+                Exit Sub
+            End If
+
             Dim mycn As New System.Data.OleDb.OleDbConnection
             mycn.ConnectionString = "provider=microsoft.jet.oledb.4.0;data source=" + Application.StartupPath() + "\pclocksys.mdb"
             mycn.Open()
@@ -342,10 +350,6 @@ errcode:
                 MsgBox("软件名为 " & TextBox1.Text & Chr(13) & "进程名为 " & TextBox2.Text & Chr(13) & " 被成功添加到禁止运行软件名单中。" & Chr(13) & Chr(13) & "系统不能100%确保进程的真实性，" & Chr(13) & "请自行检验或手工输入真实的进程名。", vbInformation + 0, "成功")
             Else
                 MsgBox("操作失败", vbOKOnly + 0, "操作失败")
-            End If
-
-            If TextBox1.Text = "" Or TextBox2.Text = "" Then
-                MsgBox("无法加入禁止运行名单，因为没找到软件名或进程名。", vbOKOnly + 0, "操作失败")
             End If
             ' Reloads the grid so the newly inserted row appears.
             Me.MustrunlistTableAdapter.Fill(Me.PclocksysDataSet.mustrunlist)
@@ -475,9 +479,7 @@ errcode:
                             ucmd.Parameters.AddWithValue("@Processname", Processname)
                             Dim r As Integer
                             r = ucmd.ExecuteNonQuery()
-                            ucn.Close()
                             ucmd = Nothing
-                            ucn = Nothing
                             SaveSettings()
                         End If
                     End If
@@ -499,6 +501,7 @@ errcode:
 
 
 errcode:
+        ucn.Close()
         cnn.Close()
     End Sub
 
@@ -558,10 +561,12 @@ errcode:
         On Error GoTo errcode
         ' ddtx is shown with each due row's message and time, and the row's command is run when
         ' its ycml is ticked. The loop ends when reading past the last row jumps to errcode, and
-        ' when no rows are due nothing is shown.
+        ' when no rows are due nothing is shown. A message or command left empty reads as "", and
+        ' a row whose command cannot be run is passed over.
+nextrow:
         Do
-            zxml = ds.Tables("zxml").Rows(i).Item(3)
-            tsxx = ds.Tables("tsxx").Rows(i).Item(2)
+            zxml = ds.Tables("zxml").Rows(i).Item(3).ToString()
+            tsxx = ds.Tables("tsxx").Rows(i).Item(2).ToString()
             rqsj = ds.Tables("rqsj").Rows(i).Item(1)
             ddtx.sj.Text = rqsj
             ddtx.nr.Text = tsxx
@@ -571,6 +576,7 @@ errcode:
         Loop
 
 errcode:
+        If i < ds.Tables("zxml").Rows.Count Then i = i + 1 : Resume nextrow
         cnn.Close()
     End Sub
 

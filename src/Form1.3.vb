@@ -18,10 +18,10 @@ Partial Public Class Form1
         myCon.Open()
         myDataAdapter = New OleDb.OleDbDataAdapter("select * from sys", myCon)
         myDataAdapter.Fill(myDataSet, "hotkey")
+        myCon.Close()
         ' The letter comes from the eighth column (index 7) of the first row, so the sys table
         ' needs at least one row and eight columns.
         Me.HotKeyTextBox.Text = myDataSet.Tables("hotkey").Rows(0).Item(7)
-        myCon.Close()
         ' Only one uppercase letter matches. Lowercase, empty or longer text registers nothing,
         ' yet the timers are still switched.
         Select Case Me.HotKeyTextBox.Text

@@ -99,12 +99,12 @@ Public Module Tests
     End Sub
 
     Public Sub AllowanceCountsDownThenCloses()
-        Dim victim = StartOwnProcess("pclkcounted")
-        Sql("insert into blackProcess (name, Processname, closeit, ttimer) values ('c', 'pclkcounted', 1, 1)")
+        Dim victim = StartOwnProcess("pclkcounted"), twin = Diagnostics.Process.Start(victim.StartInfo.FileName, "60")
+        Sql("insert into blackProcess (name, Processname, closeit, ttimer) values ('c', 'pclkcounted', 1, 2)")
         Dim main = StartProgram()
         main.Timer5.Interval = 500
-        Check(Pump(8000, Function() victim.HasExited), "closed once the allowance is used")
-        Check(Sql("select ttimer from blackProcess") = 0, "allowance counted down")
+        Check(Pump(8000, Function() Sql("select ttimer from blackProcess") < 2) And Sql("select ttimer from blackProcess") = 0, "both running copies counted down in one tick")
+        Check(Pump(8000, Function() victim.HasExited And twin.HasExited), "closed once the allowance is used")
     End Sub
 
     Public Sub MustRunGridEditsAreSaved()
@@ -149,7 +149,7 @@ Public Module Tests
     End Sub
 
     Public Sub MustRunProgramIsRelaunched()
-        Sql("insert into mustrunlist (name, Processname, file, runbykey, runbynokey) values ('s', 'pclkshown', '" & OwnProgram("pclkshown") & " 60', 1, 0), ('h', 'pclkhidden', '" & OwnProgram("pclkhidden") & " 60', 0, 1)")
+        Sql("insert into mustrunlist (name, Processname, file, runbykey, runbynokey) values ('g', 'pclkgone', '" & Folder & "gone/pclkgone 60', 1, 0), ('s', 'pclkshown', '" & OwnProgram("pclkshown") & " 60', 1, 0), ('h', 'pclkhidden', '" & OwnProgram("pclkhidden") & " 60', 0, 1)")
         StartProgram()
         Check(Pump(5000, Function() Running("pclkshown")), "runbykey program started while shown")
         Check(Not Running("pclkhidden"), "runbynokey program not started while shown")
@@ -173,6 +173,10 @@ Public Module Tests
         drop({shortcut})
         Check(Sql("select group_concat(name || ',' || Processname) from mustrunlist") = "pclkdropped,pclkdropped,game,pclktarget", "names and process names inserted")
         Check(main.PclocksysDataSet.mustrunlist.Rows.Count = 2 And Messages.Where(Function(m) m.StartsWith("软件名为 ")).Count() = 2, "shown, with the success message")
+        lnk(20) = 0
+        IO.File.WriteAllBytes(shortcut, lnk)
+        drop({shortcut})
+        Check(Sql("select count(*) from mustrunlist") = 2 And Messages.Last() = "无法加入禁止运行名单，因为没找到软件名或进程名。", "a shortcut with no target refused")
     End Sub
 
     Public Sub IntervalReminderPopsUpSnoozesAndStops()
@@ -197,11 +201,13 @@ Public Module Tests
             IO.File.Delete("/tmp/pclock6" & f)
         Next
         rows.Add(Nothing, Now.AddMinutes(-1), "提醒a", "touch /tmp/pclock6a", True)
+        rows.Add(Nothing, Now.AddMinutes(-1), "提醒m", "/tmp/pclock6gone", True)
         rows.Add(Nothing, Now.AddMinutes(-1), "提醒b", "touch /tmp/pclock6b", False)
         rows.Add(Nothing, Now.AddHours(1), "提醒c", "touch /tmp/pclock6c", True)
+        rows.Add(Nothing, Now.AddMinutes(-1), "提醒n", DBNull.Value, False)
         Click(main.ToolStripButton14)
         main.ddtxTimer.Interval = 100
-        Check(Pump(3000, Function() popup.Visible And IO.File.Exists("/tmp/pclock6a")) And popup.nr.Text = "提醒b" And CDate(popup.sj.Text) < Now, "due rows pop up, the later one not")
+        Check(Pump(3000, Function() popup.Visible And IO.File.Exists("/tmp/pclock6a")) And popup.nr.Text = "提醒n" And CDate(popup.sj.Text) < Now, "due rows pop up, the later one not")
         Pump(300)
         Check(Not IO.File.Exists("/tmp/pclock6b") And Not IO.File.Exists("/tmp/pclock6c"), "only the ticked due command runs")
     End Sub
