@@ -26,9 +26,9 @@ Partial Class Form1
     Friend WithEvents udog1 As System.Windows.Forms.CheckBox
     Friend WithEvents udog2 As System.Windows.Forms.CheckBox
     Friend WithEvents Textpass As System.Windows.Forms.TextBox
-    Friend WithEvents FirstActionButton As System.Windows.Forms.Button
+    Friend WithEvents LockScreenButton As System.Windows.Forms.Button
     Friend WithEvents StatusLabel As System.Windows.Forms.Label
-    Friend WithEvents SecondActionButton As System.Windows.Forms.Button
+    Friend WithEvents RunInBackgroundButton As System.Windows.Forms.Button
     Friend WithEvents aboutme As System.Windows.Forms.TextBox
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents Label19 As System.Windows.Forms.Label

@@ -41,7 +41,7 @@ Partial Public Class Form1
     Friend WithEvents connectnetcheck As System.Windows.Forms.CheckBox
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
 
-    Private Sub ljys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondActionButton.Click
+    Private Sub ljys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunInBackgroundButton.Click
         ' Asc reads only the first character, and codes 65 to 90 are the uppercase letters A to Z.
         ' Lowercase or non-letter input is rejected here.
         If HotKeyTextBox.Text = "" Or HotKeyTextBox.Text = " " Then

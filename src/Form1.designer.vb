@@ -34,11 +34,11 @@ Partial Class Form1
         Me.Label19 = New System.Windows.Forms.Label()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.connectnetcheck = New System.Windows.Forms.CheckBox()
-        Me.RegistrationCheckBox = New System.Windows.Forms.CheckBox()
+        Me.SilentStartCheckBox = New System.Windows.Forms.CheckBox()
         Me.HotKeyTextBox = New System.Windows.Forms.TextBox()
         Me.Label20 = New System.Windows.Forms.Label()
-        Me.SecondActionButton = New System.Windows.Forms.Button()
-        Me.FirstActionButton = New System.Windows.Forms.Button()
+        Me.RunInBackgroundButton = New System.Windows.Forms.Button()
+        Me.LockScreenButton = New System.Windows.Forms.Button()
         Me.PictureBox4 = New System.Windows.Forms.PictureBox()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
@@ -310,11 +310,11 @@ Partial Class Form1
         '
         Me.Panel3.BackColor = System.Drawing.Color.Transparent
         Me.Panel3.Controls.Add(Me.connectnetcheck)
-        Me.Panel3.Controls.Add(Me.RegistrationCheckBox)
+        Me.Panel3.Controls.Add(Me.SilentStartCheckBox)
         Me.Panel3.Controls.Add(Me.HotKeyTextBox)
         Me.Panel3.Controls.Add(Me.Label20)
-        Me.Panel3.Controls.Add(Me.SecondActionButton)
-        Me.Panel3.Controls.Add(Me.FirstActionButton)
+        Me.Panel3.Controls.Add(Me.RunInBackgroundButton)
+        Me.Panel3.Controls.Add(Me.LockScreenButton)
         Me.Panel3.Controls.Add(Me.PictureBox4)
         Me.Panel3.Controls.Add(Me.Label7)
         Me.Panel3.Controls.Add(Me.Label6)
@@ -341,15 +341,15 @@ Partial Class Form1
         Me.connectnetcheck.Text = "禁止使用windows任务管理器"
         Me.connectnetcheck.UseVisualStyleBackColor = True
         '
-        'RegistrationCheckBox
+        'SilentStartCheckBox
         '
-        Me.RegistrationCheckBox.AutoSize = True
-        Me.RegistrationCheckBox.Location = New System.Drawing.Point(146, 18)
-        Me.RegistrationCheckBox.Name = "RegistrationCheckBox"
-        Me.RegistrationCheckBox.Size = New System.Drawing.Size(72, 16)
-        Me.RegistrationCheckBox.TabIndex = 15
-        Me.RegistrationCheckBox.Text = "静默启动"
-        Me.RegistrationCheckBox.UseVisualStyleBackColor = True
+        Me.SilentStartCheckBox.AutoSize = True
+        Me.SilentStartCheckBox.Location = New System.Drawing.Point(146, 18)
+        Me.SilentStartCheckBox.Name = "SilentStartCheckBox"
+        Me.SilentStartCheckBox.Size = New System.Drawing.Size(72, 16)
+        Me.SilentStartCheckBox.TabIndex = 15
+        Me.SilentStartCheckBox.Text = "静默启动"
+        Me.SilentStartCheckBox.UseVisualStyleBackColor = True
         '
         'HotKeyTextBox
         '
@@ -369,25 +369,25 @@ Partial Class Form1
         Me.Label20.TabIndex = 13
         Me.Label20.Text = "热键设置：Alt + Ctrl +"
         '
-        'SecondActionButton
+        'RunInBackgroundButton
         '
-        Me.SecondActionButton.Location = New System.Drawing.Point(266, 118)
-        Me.SecondActionButton.Name = "SecondActionButton"
-        Me.SecondActionButton.Size = New System.Drawing.Size(77, 30)
-        Me.SecondActionButton.TabIndex = 12
-        Me.SecondActionButton.Text = "后台运行"
-        Me.SecondActionButton.UseVisualStyleBackColor = True
-        Me.SecondActionButton.Visible = False
+        Me.RunInBackgroundButton.Location = New System.Drawing.Point(266, 118)
+        Me.RunInBackgroundButton.Name = "RunInBackgroundButton"
+        Me.RunInBackgroundButton.Size = New System.Drawing.Size(77, 30)
+        Me.RunInBackgroundButton.TabIndex = 12
+        Me.RunInBackgroundButton.Text = "后台运行"
+        Me.RunInBackgroundButton.UseVisualStyleBackColor = True
+        Me.RunInBackgroundButton.Visible = False
         '
-        'FirstActionButton
+        'LockScreenButton
         '
-        Me.FirstActionButton.Location = New System.Drawing.Point(183, 118)
-        Me.FirstActionButton.Name = "FirstActionButton"
-        Me.FirstActionButton.Size = New System.Drawing.Size(77, 30)
-        Me.FirstActionButton.TabIndex = 11
-        Me.FirstActionButton.Text = "立即锁屏"
-        Me.FirstActionButton.UseVisualStyleBackColor = True
-        Me.FirstActionButton.Visible = False
+        Me.LockScreenButton.Location = New System.Drawing.Point(183, 118)
+        Me.LockScreenButton.Name = "LockScreenButton"
+        Me.LockScreenButton.Size = New System.Drawing.Size(77, 30)
+        Me.LockScreenButton.TabIndex = 11
+        Me.LockScreenButton.Text = "立即锁屏"
+        Me.LockScreenButton.UseVisualStyleBackColor = True
+        Me.LockScreenButton.Visible = False
         '
         'PictureBox4
         '

@@ -48,7 +48,7 @@ Partial Public Class Form1
     ''' Ticked by Form1_Load when column 9 of the sys row is true, which also registers the hotkey
     ''' at load instead of showing the window.
     ''' </summary>
-    Friend WithEvents RegistrationCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SilentStartCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents YcmlCheckBox As System.Windows.Forms.CheckBox
 
     ''' <summary>
@@ -144,8 +144,8 @@ Partial Public Class Form1
         Me.Hide()
         If StatusLabel.Text = "大众免费版" Then
             Me.Show()
-            FirstActionButton.Visible = True
-            SecondActionButton.Visible = True
+            LockScreenButton.Visible = True
+            RunInBackgroundButton.Visible = True
             lockscmCheck.Enabled = False '关闭电脑锁锁定功能
             aboutme.Text = "每套标准的MP2PC电脑卫士都是单独生成制作的软件和硬件的统一体，拥有全球唯一的数字ID相匹配，即用户拿到手中的软件只与拿到手中的硬件匹配，安全性极高，杜绝破解及仿制的可能，为您的电脑资料安全保驾护航。您现在使用的是MP2PC电脑卫士大众免费版，此版本仅为MP2PC电脑卫士软件端，无数字ID和MP2PC电脑卫士硬件端，部分功能已被屏蔽。请购买整套标准版MP2PC电脑卫士。。"
             udog1.Checked = False
@@ -166,8 +166,8 @@ Partial Public Class Form1
         ' kept only while the status is unregistered.
         If StatusLabel.Text = "A计划(未注册)" Or StatusLabel.Text = "A计划" Then
             Me.Show()
-            FirstActionButton.Visible = True
-            SecondActionButton.Visible = True
+            LockScreenButton.Visible = True
+            RunInBackgroundButton.Visible = True
             lockscmCheck.Enabled = False '关闭电脑锁锁定功能
             aboutme.Text = "每套标准的MP2PC电脑卫士都是单独生成制作的软件和硬件的统一体，拥有全球唯一的数字ID相匹配，即用户拿到手中的软件只与拿到手中的硬件匹配，安全性极高，杜绝破解及仿制的可能，为您的电脑资料安全保驾护航。您现在使用的是MP2PC电脑卫士大众免费版，此版本仅为MP2PC电脑卫士软件端，无数字ID和MP2PC电脑卫士硬件端，部分功能已被屏蔽。请购买整套标准版MP2PC电脑卫士。。"
             udog1.Checked = False
@@ -229,12 +229,12 @@ Partial Public Class Form1
             inputunlockCheck.Checked = True
         End If
         HotKeyTextBox.Text = MyDataSet.Tables("hotkey").Rows(0).Item(7)
-        ' A false jmqd shows the window now. A true one ticks RegistrationCheckBox and runs
+        ' A false jmqd shows the window now. A true one ticks SilentStartCheckBox and runs
         ' LoadHotkeyAndRegister instead.
         If MyDataSet.Tables("jmqd").Rows(0).Item(9) = False Then
             Me.Show()
         Else
-            RegistrationCheckBox.Checked = True
+            SilentStartCheckBox.Checked = True
             Call LoadHotkeyAndRegister()
         End If
         If sysruncheck.Checked = True Then
@@ -490,7 +490,7 @@ HasError:
         mycmd.Parameters.AddWithValue("@lockscm", lockscmCheck.Checked)
         mycmd.Parameters.AddWithValue("@inputunlock", inputunlockCheck.Checked)
         mycmd.Parameters.AddWithValue("@hotkey", HotKeyTextBox.Text)
-        mycmd.Parameters.AddWithValue("@jmqd", RegistrationCheckBox.Checked)
+        mycmd.Parameters.AddWithValue("@jmqd", SilentStartCheckBox.Checked)
         mycmd.ExecuteNonQuery()
         mycn.Close()
     End Sub

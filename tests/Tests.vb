@@ -15,7 +15,7 @@ Public Module Tests
         Dim main = StartProgram()
         main.remotesvrcheck.Checked = True
         main.inputunlockCheck.Checked = True
-        main.RegistrationCheckBox.Checked = False
+        main.SilentStartCheckBox.Checked = False
         main.lmdbar.Value = 25
         main.HotKeyTextBox.Text = "Q"
         Click(main.Button3)
@@ -37,7 +37,7 @@ Public Module Tests
         Dim main = StartProgram()
         main.HotKeyTextBox.Text = ""
         Check(Messages.Contains("热键必须是A-Z之间的字母。") And main.HotKeyTextBox.Text = "M", "empty letter reset to M")
-        Click(main.SecondActionButton)
+        Click(main.RunInBackgroundButton)
         Check(Messages.Contains("按 ALT + CTRL + M 键唤出主界面") And Not main.Visible And main.Timer1.Enabled And Not main.Timer2.Enabled, "hidden behind the hotkey")
         Pump(300)
         Diagnostics.Process.Start("xdotool", "key ctrl+alt+m").WaitForExit()
@@ -47,7 +47,7 @@ Public Module Tests
     Public Sub StoredHotkeyIsRegisteredAtStart()
         Sql("update sys set hotkey = 'K', jmqd = 1 where 编号 = 1")
         Dim main = StartProgram()
-        Check(main.RegistrationCheckBox.Checked And main.Timer1.Enabled And Not main.Timer2.Enabled, "silent start registers the hotkey")
+        Check(main.SilentStartCheckBox.Checked And main.Timer1.Enabled And Not main.Timer2.Enabled, "silent start registers the hotkey")
         main.Hide()
         Diagnostics.Process.Start("xdotool", "key ctrl+alt+k").WaitForExit()
         Check(Pump(3000, Function() main.Visible), "Ctrl+Alt+K shows the window")
