@@ -45,15 +45,15 @@ Partial Public Class Form1
         ' Asc reads only the first character, and codes 65 to 90 are the uppercase letters A to Z.
         ' Lowercase or non-letter input is rejected here.
         If HotKeyTextBox.Text = "" Or HotKeyTextBox.Text = " " Then
-            MsgBox("未设置热键或热键设置错误！", 64 + 0, "MP2PC电脑卫士")
+            MsgBox("未设置热键或热键设置错误！", vbInformation, "MP2PC电脑卫士")
             Exit Sub
         ElseIf Asc(HotKeyTextBox.Text) >= 65 And Asc(HotKeyTextBox.Text) <= 90 Then
 
         Else
-            MsgBox("未设置热键或热键设置错误！", 64 + 0, "MP2PC电脑卫士")
+            MsgBox("未设置热键或热键设置错误！", vbInformation, "MP2PC电脑卫士")
             Exit Sub
         End If
-        MsgBox("按 ALT + CTRL + " & HotKeyTextBox.Text & " 键唤出主界面", 64 + 0, "MP2PC电脑卫士")
+        MsgBox("按 ALT + CTRL + " & HotKeyTextBox.Text & " 键唤出主界面", vbInformation, "MP2PC电脑卫士")
         ' Modifier 3 is MOD_ALT (1) plus MOD_CONTROL (2). The virtual-key codes for A to Z equal
         ' their ASCII codes, so "M" registers as 77 and gives Ctrl+Alt+M.
         Select Case HotKeyTextBox.Text
@@ -170,10 +170,8 @@ nextrow:
                 Dim ps() As Process = Process.GetProcesses()
                 Dim p As Process
                 Dim pname As String = ""
-                Dim ppname As String
                 For Each p In ps
                     pname = p.ProcessName
-                    ppname = pname
                     pname = LCase(pname)
                     Processname = LCase(Processname)
                     ' Matching is a lowercase substring test, so a stored name of "note" counts as
@@ -232,7 +230,7 @@ errcode:
 
         Else
             HotKeyTextBox.Text = "M"
-            MsgBox("热键必须是A-Z之间的字母。", 64 + 0, "MP2PC电脑卫士")
+            MsgBox("热键必须是A-Z之间的字母。", vbInformation, "MP2PC电脑卫士")
         End If
     End Sub
 
@@ -328,7 +326,7 @@ errcode:
 
 
             If TextBox1.Text = "" Or TextBox2.Text = "" Then
-                MsgBox("无法加入禁止运行名单，因为没找到软件名或进程名。", vbOKOnly + 0, "操作失败")
+                MsgBox("无法加入禁止运行名单，因为没找到软件名或进程名。", vbOKOnly, "操作失败")
                 Exit Sub
             End If
 
@@ -347,9 +345,9 @@ errcode:
             mycmd = Nothing
             mycn = Nothing
             If r > 0 Then
-                MsgBox("软件名为 " & TextBox1.Text & Chr(13) & "进程名为 " & TextBox2.Text & Chr(13) & " 被成功添加到禁止运行软件名单中。" & Chr(13) & Chr(13) & "系统不能100%确保进程的真实性，" & Chr(13) & "请自行检验或手工输入真实的进程名。", vbInformation + 0, "成功")
+                MsgBox("软件名为 " & TextBox1.Text & Chr(13) & "进程名为 " & TextBox2.Text & Chr(13) & " 被成功添加到禁止运行软件名单中。" & Chr(13) & Chr(13) & "系统不能100%确保进程的真实性，" & Chr(13) & "请自行检验或手工输入真实的进程名。", vbInformation, "成功")
             Else
-                MsgBox("操作失败", vbOKOnly + 0, "操作失败")
+                MsgBox("操作失败", vbOKOnly, "操作失败")
             End If
             ' Reloads the grid so the newly inserted row appears.
             Me.MustrunlistTableAdapter.Fill(Me.PclocksysDataSet.mustrunlist)
@@ -444,16 +442,16 @@ errcode:
 
         Dim i As Integer = 0
         Dim Processname As String = "  "
-        Dim mfile As String = "  "
+        Dim closeit As String = "  "
         Dim mtmp As String
         On Error GoTo errcode
         Do
             Dim usecond As Long
             usecond = Int(ds.Tables("ttimer").Rows(i).Item(4))
-            mfile = ds.Tables("closeit").Rows(i).Item(3)
+            closeit = ds.Tables("closeit").Rows(i).Item(3)
             Processname = (ds.Tables("Processname").Rows(i).Item(2))
             ' Only rows whose closeit column converts to True are enforced.
-            If mfile = True Then
+            If closeit = True Then
 
                 Dim ps() As Process = Process.GetProcesses()
                 Dim p As Process
@@ -477,8 +475,7 @@ errcode:
                             '统计使用时间
                             ucmd = New System.Data.OleDb.OleDbCommand("update blackProcess set ttimer = ttimer -1 where Processname = ?", ucn)
                             ucmd.Parameters.AddWithValue("@Processname", Processname)
-                            Dim r As Integer
-                            r = ucmd.ExecuteNonQuery()
+                            ucmd.ExecuteNonQuery()
                             ucmd = Nothing
                             SaveSettings()
                         End If

@@ -350,7 +350,7 @@ err1:
                     ' Matching is a case-insensitive substring test: an entry "note" matches both
                     ' "notepad" and "Notepad2". An empty entry matches every process, since
                     ' IndexOf of an empty string is 0.
-                    If execute.IndexOf(processname) <> "-1" Then
+                    If execute.IndexOf(processname) <> -1 Then
                         ' The unlowered name is stored because KillMatchingProcesses compares
                         ' names exactly.
                         CurrentProcessName = a1
